@@ -1,0 +1,103 @@
+''' <summary>
+''' Drives the CompareFolders form as a user does: two real folders, the path boxes, the buttons.
+''' </summary>
+Public Class CompareFoldersTests
+    Implements IDisposable
+
+    Private ReadOnly Form As New Global.CompareFolders.CompareFolders()
+    Private ReadOnly Folder1 As String = MakeFolder("a.txt", "b.txt", "c.doc")
+    Private ReadOnly Folder2 As String = MakeFolder("a.txt", "b.doc", "d.log")
+
+    Private Shared Function MakeFolder(ParamArray Files() As String) As String
+        Dim Folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(Folder)
+        For Each FileName In Files
+            File.WriteAllText(Path.Combine(Folder, FileName), FileName)
+        Next
+        Return Folder
+    End Function
+
+    Private Function FormControl(ByVal Name As String) As Control
+        Return Form.Controls(Name)
+    End Function
+
+    Private Function List(ByVal Name As String) As CheckedListBox
+        Return DirectCast(FormControl(Name), CheckedListBox)
+    End Function
+
+    Private Shared Function Checked(ByVal clb As CheckedListBox) As String()
+        Return clb.CheckedItems.Cast(Of Object).Select(Function(Item) Item.ToString()).ToArray()
+    End Function
+
+    Private Sub CompareBoth()
+        Form.Show()
+        FormControl("txtF1Path").Text = Folder1
+        FormControl("txtF2Path").Text = Folder2
+        DirectCast(FormControl("btnCompare"), Button).PerformClick()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Form.Dispose()
+        Directory.Delete(Folder1, True)
+        Directory.Delete(Folder2, True)
+    End Sub
+
+    <Fact>
+    Public Sub CompareWithExtensionsChecksMissingFilesAndTurnsOnButtons()
+        CompareBoth()
+
+        Assert.Equal({"b.txt", "c.doc"}, Checked(List("clbF1Contents")))
+        Assert.Equal({"b.doc", "d.log"}, Checked(List("clbF2Contents")))
+        Assert.Equal({"b.txt", "c.doc"}, Checked(List("clbF1CHK")))
+        For Each Name In {"btnCopyF1Files", "btnDelF1ChkFiles", "btnCopyF2Files", "btnDelF2ChkFiles"}
+            Assert.True(FormControl(Name).Enabled, Name)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub CompareWithoutExtensionsMatchesOnNameAlone()
+        Form.Show()
+        DirectCast(FormControl("btnExtOpt"), Button).PerformClick()
+        Assert.Equal("Comparing without file extensions", FormControl("btnExtOpt").Text)
+
+        CompareBoth()
+
+        Assert.Equal({"a", "b", "c"}, List("clbF1Contents").Items.Cast(Of Object).Select(Function(Item) Item.ToString()))
+        Assert.Equal({"c"}, Checked(List("clbF1Contents")))
+        Assert.Equal({"d"}, Checked(List("clbF2Contents")))
+        ' The hidden checklist keeps the full names that copy and delete act on.
+        Assert.Equal({"c.doc"}, Checked(List("clbF1CHK")))
+    End Sub
+
+    <Fact>
+    Public Sub EditingAPathTurnsOffThatSidesButtons()
+        CompareBoth()
+
+        FormControl("txtF1Path").Text = Folder1 & "x"
+
+        Assert.False(FormControl("btnCopyF1Files").Enabled)
+        Assert.False(FormControl("btnDelF1ChkFiles").Enabled)
+        Assert.True(FormControl("btnCopyF2Files").Enabled)
+        Assert.True(FormControl("btnDelF2ChkFiles").Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub CopyChkFilesCopiesOnlyCheckedFilesAndReloads()
+        CompareBoth()
+
+        Form.CopyChkFiles(List("clbF1CHK").CheckedItems, Folder1, Folder2)
+
+        Assert.Equal({"a.txt", "b.doc", "b.txt", "c.doc", "d.log"}, Directory.GetFiles(Folder2).Select(Function(F) Path.GetFileName(F)).OrderBy(Function(F) F, StringComparer.Ordinal))
+        Assert.Equal(5, List("clbF2Contents").Items.Count)
+        Assert.Empty(List("clbF1CHK").CheckedItems)
+    End Sub
+
+    <Fact>
+    Public Sub MessageAndCreateValidPathRules()
+        Assert.Contains("Instructions:", Form.Message("MB:Help"))
+        Assert.Equal("ERROR: Info not specified", Form.Message("MB:NoSuchKey"))
+        Assert.Equal("C:\a.txt", Form.CreateValidPath("C:\", "a.txt"))
+        Assert.Equal("C:\Data\a.txt", Form.CreateValidPath("C:\Data", "a.txt"))
+    End Sub
+
+End Class
