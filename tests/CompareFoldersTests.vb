@@ -93,6 +93,18 @@ Public Class CompareFoldersTests
     End Sub
 
     <Fact>
+    Public Sub ProgramStartsWithTheCompareFoldersForm()
+        Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        Dim App = Activator.CreateInstance(Form.GetType().Assembly.GetType("CompareFolders.My.MyApplication"), True)
+        App.GetType().GetMethod("OnCreateMainForm", Flags).Invoke(App, Nothing)
+
+        Using MainForm = App.GetType().GetProperty("MainForm", Flags).GetValue(App)
+            Assert.IsType(Of Global.CompareFolders.CompareFolders)(MainForm)
+        End Using
+        Assert.True(App.SaveMySettingsOnExit)
+    End Sub
+
+    <Fact>
     Public Sub MessageAndCreateValidPathRules()
         Assert.Contains("Instructions:", Form.Message("MB:Help"))
         Assert.Equal("ERROR: Info not specified", Form.Message("MB:NoSuchKey"))
