@@ -93,6 +93,17 @@ Public Class CompareFoldersTests
     End Sub
 
     <Fact>
+    Public Sub DeleteChkFilesDeletesOnlyCheckedFilesAndReloads()
+        CompareBoth()
+
+        Form.DeleteChkFiles(List("clbF2CHK").CheckedItems, Folder2, List("clbF2Contents"), List("clbF2ContentsHIDDEN"), List("clbF2CHK"))
+
+        Assert.Equal({"a.txt"}, Directory.GetFiles(Folder2).Select(Function(F) Path.GetFileName(F)))
+        Assert.Equal(3, Directory.GetFiles(Folder1).Length)
+        Assert.Equal({"a.txt"}, List("clbF2Contents").Items.Cast(Of Object).Select(Function(Item) Item.ToString()))
+    End Sub
+
+    <Fact>
     Public Sub ProgramStartsWithTheCompareFoldersForm()
         Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
         Dim App = Activator.CreateInstance(Form.GetType().Assembly.GetType("CompareFolders.My.MyApplication"), True)
