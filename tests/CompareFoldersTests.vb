@@ -25,8 +25,8 @@ Public Class CompareFoldersTests
         Return DirectCast(FormControl(Name), CheckedListBox)
     End Function
 
-    Private Shared Function Checked(ByVal clb As CheckedListBox) As String()
-        Return clb.CheckedItems.Cast(Of Object).Select(Function(Item) Item.ToString()).ToArray()
+    Private Shared Function Names(ByVal Items As Collections.IEnumerable) As String()
+        Return Items.Cast(Of Object).Select(Function(Item) Item.ToString()).ToArray()
     End Function
 
     Private Sub CompareBoth()
@@ -46,9 +46,9 @@ Public Class CompareFoldersTests
     Public Sub CompareWithExtensionsChecksMissingFilesAndTurnsOnButtons()
         CompareBoth()
 
-        Assert.Equal({"b.txt", "c.doc"}, Checked(List("clbF1Contents")))
-        Assert.Equal({"b.doc", "d.log"}, Checked(List("clbF2Contents")))
-        Assert.Equal({"b.txt", "c.doc"}, Checked(List("clbF1CHK")))
+        Assert.Equal({"b.txt", "c.doc"}, Names(List("clbF1Contents").CheckedItems))
+        Assert.Equal({"b.doc", "d.log"}, Names(List("clbF2Contents").CheckedItems))
+        Assert.Equal({"b.txt", "c.doc"}, Names(List("clbF1CHK").CheckedItems))
         For Each Name In {"btnCopyF1Files", "btnDelF1ChkFiles", "btnCopyF2Files", "btnDelF2ChkFiles"}
             Assert.True(FormControl(Name).Enabled, Name)
         Next
@@ -62,11 +62,11 @@ Public Class CompareFoldersTests
 
         CompareBoth()
 
-        Assert.Equal({"a", "b", "c"}, List("clbF1Contents").Items.Cast(Of Object).Select(Function(Item) Item.ToString()))
-        Assert.Equal({"c"}, Checked(List("clbF1Contents")))
-        Assert.Equal({"d"}, Checked(List("clbF2Contents")))
+        Assert.Equal({"a", "b", "c"}, Names(List("clbF1Contents").Items))
+        Assert.Equal({"c"}, Names(List("clbF1Contents").CheckedItems))
+        Assert.Equal({"d"}, Names(List("clbF2Contents").CheckedItems))
         ' The hidden checklist keeps the full names that copy and delete act on.
-        Assert.Equal({"c.doc"}, Checked(List("clbF1CHK")))
+        Assert.Equal({"c.doc"}, Names(List("clbF1CHK").CheckedItems))
     End Sub
 
     <Fact>
@@ -100,7 +100,7 @@ Public Class CompareFoldersTests
 
         Assert.Equal({"a.txt"}, Directory.GetFiles(Folder2).Select(Function(F) Path.GetFileName(F)))
         Assert.Equal(3, Directory.GetFiles(Folder1).Length)
-        Assert.Equal({"a.txt"}, List("clbF2Contents").Items.Cast(Of Object).Select(Function(Item) Item.ToString()))
+        Assert.Equal({"a.txt"}, Names(List("clbF2Contents").Items))
     End Sub
 
     <Fact>
