@@ -56,12 +56,15 @@ Public Class CompareFolders
         If sender Is txtF1Path Then
             btnDelF1ChkFiles.Enabled = False
             btnCopyF1Files.Enabled = False
-            ' Clearing the path and disabling this folder's buttons means copy and delete only run
-            ' against paths that were actually compared.
+            btnCopyF2Files.Enabled = False
+            ' Clearing the path and disabling this folder's buttons, and the other folder's copy
+            ' button that targets it, means copy and delete only run against paths that were
+            ' actually compared.
             F1Path = ""
         ElseIf sender Is txtF2Path Then
             btnDelF2ChkFiles.Enabled = False
             btnCopyF2Files.Enabled = False
+            btnCopyF1Files.Enabled = False
             F2Path = ""
         End If
         'Puts generic text in message bar when text is changed

@@ -77,7 +77,8 @@ Public Class CompareFoldersTests
 
         Assert.False(FormControl("btnCopyF1Files").Enabled)
         Assert.False(FormControl("btnDelF1ChkFiles").Enabled)
-        Assert.True(FormControl("btnCopyF2Files").Enabled)
+        ' Folder 2's copy would target the edited, uncompared folder 1 path.
+        Assert.False(FormControl("btnCopyF2Files").Enabled)
         Assert.True(FormControl("btnDelF2ChkFiles").Enabled)
     End Sub
 
