@@ -271,9 +271,6 @@ Public Class CompareFolders
 
         'For each object in the given collection
         For Each Item As Object In FItemsHIDDEN
-            'Set the actual index position of the item
-            intPosition = FItemsHIDDEN.IndexOf(Item)
-
             'Set the transfer variables
             tempVar = Item
             ' FindStringExact ignores case, so "Readme.txt" in one folder matches "README.TXT" in
@@ -282,17 +279,24 @@ Public Class CompareFolders
 
             'If item cannot be found, check the item box
             If clbHIDDEN.FindStringExact(FoundString) = -1 Then
-                ' The index from the hidden list is applied to the visible and checklist boxes
-                ' too, so all three boxes must hold the same files in the same sorted order
-                ' (Sorted is set on each in the designer).
+                ' The index from the hidden list is applied to the visible box, which holds the
+                ' same names in the same sorted order (Sorted is set on each in the designer).
                 clb.SetItemChecked(intPosition, True)
-                clbCHK.SetItemChecked(intPosition, True)
                 'If search is sucessful set to false
             Else
                 clb.SetItemChecked(intPosition, False)
-                clbCHK.SetItemChecked(intPosition, False)
             End If
+            'Counts each item, so a repeated name keeps its own position
+            intPosition += 1
 
+        Next
+
+        ' The checklist holds full names, which can sort apart from the names without extensions,
+        ' so each of its items is looked up by its own name.
+        For intPosition = 0 To clbCHK.Items.Count - 1
+            FoundString = clbCHK.Items(intPosition).ToString()
+            If WithExt = False Then FoundString = Path.GetFileNameWithoutExtension(FoundString)
+            clbCHK.SetItemChecked(intPosition, clbHIDDEN.FindStringExact(FoundString) = -1)
         Next
 
     End Sub

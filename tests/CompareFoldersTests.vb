@@ -59,14 +59,18 @@ Public Class CompareFoldersTests
         Form.Show()
         DirectCast(FormControl("btnExtOpt"), Button).PerformClick()
         Assert.Equal("Comparing without file extensions", FormControl("btnExtOpt").Text)
+        ' Two files named "c", and "b c" whose full name sorts before "b.doc" but after "b" alone.
+        File.WriteAllText(Path.Combine(Folder1, "c.txt"), "c")
+        File.WriteAllText(Path.Combine(Folder2, "b c.txt"), "b c")
 
         CompareBoth()
 
-        Assert.Equal({"a", "b", "c"}, Names(List("clbF1Contents").Items))
-        Assert.Equal({"c"}, Names(List("clbF1Contents").CheckedItems))
-        Assert.Equal({"d"}, Names(List("clbF2Contents").CheckedItems))
-        ' The hidden checklist keeps the full names that copy and delete act on.
-        Assert.Equal({"c.doc"}, Names(List("clbF1CHK").CheckedItems))
+        Assert.Equal({"a", "b", "c", "c"}, Names(List("clbF1Contents").Items))
+        Assert.Equal({"c", "c"}, Names(List("clbF1Contents").CheckedItems))
+        Assert.Equal({"b c", "d"}, Names(List("clbF2Contents").CheckedItems))
+        ' The hidden checklists keep the full names that copy and delete act on.
+        Assert.Equal({"c.doc", "c.txt"}, Names(List("clbF1CHK").CheckedItems))
+        Assert.Equal({"b c.txt", "d.log"}, Names(List("clbF2CHK").CheckedItems))
     End Sub
 
     <Fact>
