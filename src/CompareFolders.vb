@@ -306,12 +306,17 @@ Public Class CompareFolders
         Dim ValidPath As String
 
         'Sends each file to the recycle bin
-        For Each CheckedItem As Object In FChkItems
-            StringHolder = CheckedItem.ToString()
-            ValidPath = CreateValidPath(FPath, StringHolder)
-            ' Files go to the recycle bin, and a dialog appears only if an error occurs.
-            My.Computer.FileSystem.DeleteFile(ValidPath, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
-        Next
+        Try
+            For Each CheckedItem As Object In FChkItems
+                StringHolder = CheckedItem.ToString()
+                ValidPath = CreateValidPath(FPath, StringHolder)
+                ' Files go to the recycle bin, and a dialog appears only if an error occurs. An
+                ' error or a cancel stops the deleting, and the status bar shows why.
+                My.Computer.FileSystem.DeleteFile(ValidPath, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+            Next
+        Catch ex As Exception
+            SBInformation.Text = ex.Message
+        End Try
 
         'Recreates the lists
         GetFiles(F1Path, clbF1Contents, clbF1ContentsHIDDEN, clbF1CHK, "Folder 1")
@@ -332,17 +337,21 @@ Public Class CompareFolders
         SBInformation.Text = Message("SB:CopyChkFiles Start")
 
         'Copies each file to the other folder
-        For Each CheckedItem As Object In FChkItems
-            StringHolder = CheckedItem.ToString()
-            OrigPath = CreateValidPath(FOrigPath, StringHolder)
-            DestinationPath = CreateValidPath(FDestinationPath, StringHolder)
-            ' Overwrite is False, so a file that now exists in the destination raises an exception
-            ' instead of being replaced.
-            My.Computer.FileSystem.CopyFile(OrigPath, DestinationPath, False)
-        Next
+        Try
+            For Each CheckedItem As Object In FChkItems
+                StringHolder = CheckedItem.ToString()
+                OrigPath = CreateValidPath(FOrigPath, StringHolder)
+                DestinationPath = CreateValidPath(FDestinationPath, StringHolder)
+                ' Overwrite is False, so a file that now exists in the destination stops the copy
+                ' instead of being replaced, and the status bar shows why.
+                My.Computer.FileSystem.CopyFile(OrigPath, DestinationPath, False)
+            Next
+            SBInformation.Text = Message("SB:CopyChkFiles End")
+        Catch ex As Exception
+            SBInformation.Text = ex.Message
+        End Try
 
         Me.Enabled = True
-        SBInformation.Text = Message("SB:CopyChkFiles End")
 
         'Recreates the lists
         GetFiles(F1Path, clbF1Contents, clbF1ContentsHIDDEN, clbF1CHK, "Folder 1")

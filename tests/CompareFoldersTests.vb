@@ -95,11 +95,22 @@ Public Class CompareFoldersTests
         Assert.Equal({"a.txt", "b.doc", "b.txt", "c.doc", "d.log"}, Directory.GetFiles(Folder2).Select(Function(F) Path.GetFileName(F)).OrderBy(Function(F) F, StringComparer.Ordinal))
         Assert.Equal(5, List("clbF2Contents").Items.Count)
         Assert.Empty(List("clbF1CHK").CheckedItems)
+
+        ' A file that already exists in the destination stops the copy, but the form comes back.
+        CompareBoth()
+        File.WriteAllText(Path.Combine(Folder1, "d.log"), "d.log")
+        Form.CopyChkFiles(List("clbF2CHK").CheckedItems, Folder2, Folder1)
+
+        Assert.True(Form.Enabled)
+        Assert.NotEqual("Files have been copied.", DirectCast(FormControl("StatusBar"), StatusStrip).Items("SBInformation").Text)
+        Assert.Equal(5, List("clbF1Contents").Items.Count)
     End Sub
 
     <Fact>
     Public Sub DeleteChkFilesDeletesOnlyCheckedFilesAndReloads()
         CompareBoth()
+        ' A checked file that is gone by the time of the delete must not stop the reload.
+        File.Delete(Path.Combine(Folder2, "d.log"))
 
         Form.DeleteChkFiles(List("clbF2CHK").CheckedItems, Folder2, List("clbF2Contents"), List("clbF2ContentsHIDDEN"), List("clbF2CHK"))
 
