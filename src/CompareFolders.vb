@@ -73,7 +73,7 @@ Public Class CompareFolders
     End Sub
 
     Private Sub btnBrowseFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowseF1.Click, btnBrowseF2.Click
-        BrowseFolder.ShowDialog()
+        If BrowseFolder.ShowDialog() <> DialogResult.OK Then Exit Sub
         'Checks the clicked button and fills the proper textbox
         If sender Is btnBrowseF1 Then
             ' Setting Text raises TextChanged, which disables this folder's buttons until the next
