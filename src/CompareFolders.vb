@@ -135,12 +135,13 @@ Public Class CompareFolders
 
         SBInformation.Text = Message("SB:CompareSub")
 
-        ' The buttons are turned on only when there is something to act on.
-        If clbF1Contents.CheckedItems.Count <> 0 Then
+        ' The buttons are turned on only when there is something to act on and the other folder
+        ' exists.
+        If clbF1Contents.CheckedItems.Count <> 0 And My.Computer.FileSystem.DirectoryExists(F2Path) Then
             btnDelF1ChkFiles.Enabled = True
             btnCopyF1Files.Enabled = True
         End If
-        If clbF2Contents.CheckedItems.Count <> 0 Then
+        If clbF2Contents.CheckedItems.Count <> 0 And My.Computer.FileSystem.DirectoryExists(F1Path) Then
             btnDelF2ChkFiles.Enabled = True
             btnCopyF2Files.Enabled = True
         End If
@@ -227,7 +228,7 @@ Public Class CompareFolders
         'Ensures the path is valid
         If Not My.Computer.FileSystem.DirectoryExists(FPath) Then
             ' The lists were cleared first, so this folder stays empty and every file of the other
-            ' folder ends up checked as missing.
+            ' folder ends up checked as missing, though btnCompare_Click leaves its buttons off.
             MessageBox.Show("You must enter a valid path for " & Folder & "!", Folder)
             Exit Sub
         End If
