@@ -90,10 +90,8 @@ Public Class CompareFolders
 #Region "Main Button Handling"
     'Changes extension option
     Private Sub btnExtOpt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExtOpt.Click
-        Dim True1 As Boolean = True
-
         'If extensions are used
-        If WithExt <> True1 Then
+        If Not WithExt Then
             ' Only the flag and button change here; the lists keep their old names until Compare
             ' reloads them.
             WithExt = True
@@ -101,7 +99,7 @@ Public Class CompareFolders
             btnExtOpt.ForeColor = System.Drawing.Color.ForestGreen
             SBInformation.Text = Message("SB:btnExtOpt")
             'If extensions are not used
-        ElseIf WithExt = True1 Then
+        ElseIf WithExt Then
             WithExt = False
             btnExtOpt.Text = "Comparing without file extensions"
             btnExtOpt.ForeColor = System.Drawing.Color.Blue
@@ -213,11 +211,7 @@ Public Class CompareFolders
     ''' </summary>
     ''' <remarks>A combination of methods and functions. They all serve as referenced methods by code that is called internally.</remarks>
     Public Sub GetFiles(ByVal FPath As String, ByRef clb As CheckedListBox, ByRef clbHIDDEN As CheckedListBox, ByRef clbCHK As CheckedListBox, ByVal Folder As String)
-        'Required booleans to access extension enable/disable options
-        Dim True1 As Boolean = True
-        ' In the loop below, WithExt = Nothing is true when WithExt is False, since Nothing is a
-        ' Boolean's default. In both modes clbCHK gets full file names, so delete and copy use the
-        ' real names.
+        ' In both modes clbCHK gets full file names, so delete and copy use the real names.
         Dim StringHolder As String = ""
 
         'Clears checked list boxes and the hidden extension list boxes
@@ -236,14 +230,14 @@ Public Class CompareFolders
         'Directory Search
         For Each FileFound As String In My.Computer.FileSystem.GetFiles(FPath, FileIO.SearchOption.SearchTopLevelOnly)
             'Tests to see if file extensions are required
-            If WithExt = Nothing Then
+            If Not WithExt Then
                 'Gets the filename without the extention
                 clb.Items.Add(Path.GetFileNameWithoutExtension(FileFound))
                 'Adds filenames into the hidden list box
                 clbHIDDEN.Items.Add(Path.GetFileNameWithoutExtension(FileFound))
                 'Adds filenames into the starting checklist
                 clbCHK.Items.Add(Path.GetFileName(FileFound))
-            ElseIf WithExt = True1 Then
+            ElseIf WithExt Then
                 'Gets the filename with the extension
                 clb.Items.Add(Path.GetFileName(FileFound))
                 'Adds filenames into the hidden list box
@@ -296,7 +290,7 @@ Public Class CompareFolders
         ' so each of its items is looked up by its own name.
         For intPosition = 0 To clbCHK.Items.Count - 1
             FoundString = clbCHK.Items(intPosition).ToString()
-            If WithExt = False Then FoundString = Path.GetFileNameWithoutExtension(FoundString)
+            If Not WithExt Then FoundString = Path.GetFileNameWithoutExtension(FoundString)
             clbCHK.SetItemChecked(intPosition, clbHIDDEN.FindStringExact(FoundString) = -1)
         Next
 
