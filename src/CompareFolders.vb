@@ -259,18 +259,15 @@ Public Class CompareFolders
     ''' <param name="clbCHK">ChkListBox to check items</param>
     ''' <remarks>Used in btnCompare to compare both lists to see if any items are checked having sent variables from  GetFiles</remarks>
     Public Sub Compare(ByVal FItems As CheckedListBox.ObjectCollection, ByVal FItemsHIDDEN As CheckedListBox.ObjectCollection, ByRef clb As CheckedListBox, ByRef clbHIDDEN As CheckedListBox, ByRef clbCHK As CheckedListBox)
-        'Holds the temp index position, the temp transferrable variable, and the found string
+        'Holds the temp index position and the found string
         Dim intPosition = 0
-        Dim tempVar
         Dim FoundString As String
 
         'For each object in the given collection
         For Each Item As Object In FItemsHIDDEN
-            'Set the transfer variables
-            tempVar = Item
             ' FindStringExact ignores case, so "Readme.txt" in one folder matches "README.TXT" in
             ' the other and is not checked.
-            FoundString = tempVar.ToString()
+            FoundString = Item.ToString()
 
             'If item cannot be found, check the item box
             If clbHIDDEN.FindStringExact(FoundString) = -1 Then
