@@ -154,9 +154,7 @@ Public Class CompareFolders
         Dim DeleteFilesMsg = Message("MB:btnDeleteFiles")
         'File path variables
         Dim F1ChkItems = clbF1CHK.CheckedItems
-        Dim F1ChkItemsString = clbF1CHK.Items
         Dim F2ChkItems = clbF2CHK.CheckedItems
-        Dim F2ChkItemsString = clbF2CHK.Items
 
         'File deleting message box
         DBval = MessageBox.Show(DeleteFilesMsg, "File Delete", MessageBoxButtons.YesNo, MessageBoxIcon.Hand)
@@ -183,9 +181,7 @@ Public Class CompareFolders
 
         'File path variables
         Dim F1ChkItems = clbF1CHK.CheckedItems
-        Dim F1ChkItemsString = clbF1CHK.Items
         Dim F2ChkItems = clbF2CHK.CheckedItems
-        Dim F2ChkItemsString = clbF2CHK.Items
 
         DBval = MessageBox.Show(CopyFilesMsg, "File Copy", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         Select Case DBval
@@ -212,7 +208,6 @@ Public Class CompareFolders
     ''' <remarks>A combination of methods and functions. They all serve as referenced methods by code that is called internally.</remarks>
     Public Sub GetFiles(ByVal FPath As String, ByRef clb As CheckedListBox, ByRef clbHIDDEN As CheckedListBox, ByRef clbCHK As CheckedListBox, ByVal Folder As String)
         ' In both modes clbCHK gets full file names, so delete and copy use the real names.
-        Dim StringHolder As String = ""
 
         'Clears checked list boxes and the hidden extension list boxes
         clb.Items.Clear()
