@@ -265,7 +265,7 @@ Public Class CompareFolders
             FoundString = Item.ToString()
 
             'If item cannot be found, check the item box
-            If clbHIDDEN.FindStringExact(FoundString) = -1 Then
+            If clbHIDDEN.FindStringExact(FoundString) = ListBox.NoMatches Then
                 ' The index from the hidden list is applied to the visible box, which holds the
                 ' same names in the same sorted order (Sorted is set on each in the designer).
                 clb.SetItemChecked(intPosition, True)
@@ -283,7 +283,7 @@ Public Class CompareFolders
         For intPosition = 0 To clbCHK.Items.Count - 1
             FoundString = clbCHK.Items(intPosition).ToString()
             If Not WithExt Then FoundString = Path.GetFileNameWithoutExtension(FoundString)
-            clbCHK.SetItemChecked(intPosition, clbHIDDEN.FindStringExact(FoundString) = -1)
+            clbCHK.SetItemChecked(intPosition, clbHIDDEN.FindStringExact(FoundString) = ListBox.NoMatches)
         Next
 
     End Sub
